@@ -1,0 +1,73 @@
+Public Class Form1
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExport.Click
+        Dim expCMD As String
+        ' The fields are joined without quotes, so a value containing a space reaches exp as
+        ' separate arguments. For example, u, p, db and a.dmp give "exp u/p@db File=a.dmp".
+        expCMD = "exp " & txtUserID.Text & "/" & txtPassword.Text & "@" & txtSID.Text & " File=" & txtFileSave.Text
+        If (chkFullDMP.Checked) Then
+            expCMD = expCMD & " Full=Y"
+        End If
+
+        ' An empty log box leaves out the Log= argument entirely.
+        If (txtLogFile.Text <> "") Then
+            expCMD = expCMD & " Log=" & txtLogFile.Text
+        End If
+        tsLabel1.Text = "Start Exporting ..."
+        ' This call waits up to 10000 ms for exp to exit. Shell returns after that even if exp is
+        ' still running, and the next status line is set either way.
+        Shell(expCMD, AppWinStyle.NormalFocus, True, 10000)
+        tsLabel1.Text = "Export Completed. Please check log"
+
+    End Sub
+
+    ''' <summary>
+    ''' Each setting written here must have a matching read in Form1_Load, or that field won't
+    ''' persist between sessions.
+    ''' </summary>
+    Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        My.Settings.txtUserID = txtUserID.Text
+        My.Settings.txtPassword = txtPassword.Text
+        My.Settings.txtSID = txtSID.Text
+        My.Settings.txtFileSave = txtFileSave.Text
+        My.Settings.txtLogFile = txtLogFile.Text
+        My.Settings.chkFullDMP = chkFullDMP.Checked
+
+    End Sub
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        txtUserID.Text = My.Settings.txtUserID
+        txtPassword.Text = My.Settings.txtPassword
+        txtSID.Text = My.Settings.txtSID
+        txtFileSave.Text = My.Settings.txtFileSave
+        txtLogFile.Text = My.Settings.txtLogFile
+        chkFullDMP.Checked = My.Settings.chkFullDMP
+    End Sub
+
+    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPassword.TextChanged
+
+    End Sub
+
+    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        System.Diagnostics.Process.Start("http://blog.example")
+    End Sub
+
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        My.Settings.txtUserID = txtUserID.Text
+        My.Settings.txtPassword = txtPassword.Text
+        My.Settings.txtSID = txtSID.Text
+        My.Settings.txtFileSave = txtFileSave.Text
+        My.Settings.txtLogFile = txtLogFile.Text
+        My.Settings.chkFullDMP = chkFullDMP.Checked
+
+    End Sub
+
+    Private Sub VisitUsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VisitUsToolStripMenuItem.Click
+        System.Diagnostics.Process.Start("http://blog.example")
+    End Sub
+
+    Private Sub AboutUsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutUsToolStripMenuItem.Click
+        Form2.Show()
+    End Sub
+End Class

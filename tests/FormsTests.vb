@@ -1,8 +1,3 @@
-Imports System.IO
-Imports System.Windows.Forms
-Imports WindowsApplication1
-Imports Xunit
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 'Drives Form1 and Form2 through their controls, as a user would. Export runs the exp that is

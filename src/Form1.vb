@@ -2,22 +2,24 @@ Public Class Form1
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExport.Click
         Dim expCMD As String
-        ' The fields are joined without quotes, so a value containing a space reaches exp as
-        ' separate arguments. For example, u, p, db and a.dmp give "exp u/p@db File=a.dmp".
-        expCMD = "exp " & txtUserID.Text & "/" & txtPassword.Text & "@" & txtSID.Text & " File=" & txtFileSave.Text
+        ' The connect string and the File= and Log= values are each put in double quotes, so a value
+        ' containing a space reaches exp as one argument. For example, u, p, db and my dir/a.dmp
+        ' give: exp "u/p@db" File="my dir/a.dmp"
+        expCMD = "exp """ & txtUserID.Text & "/" & txtPassword.Text & "@" & txtSID.Text & """ File=""" & txtFileSave.Text & """"
         If (chkFullDMP.Checked) Then
             expCMD = expCMD & " Full=Y"
         End If
 
         ' An empty log box leaves out the Log= argument entirely.
         If (txtLogFile.Text <> "") Then
-            expCMD = expCMD & " Log=" & txtLogFile.Text
+            expCMD = expCMD & " Log=""" & txtLogFile.Text & """"
         End If
         tsLabel1.Text = "Start Exporting ..."
-        ' This call waits up to 10000 ms for exp to exit. Shell returns after that even if exp is
-        ' still running, and the next status line is set either way.
-        Shell(expCMD, AppWinStyle.NormalFocus, True, 10000)
-        tsLabel1.Text = "Export Completed. Please check log"
+        ' This call waits up to 10000 ms for exp to exit. Shell returns 0 when exp has exited, and its
+        ' process id when it is still running. The export is reported as completed only when exp has exited.
+        If Shell(expCMD, AppWinStyle.NormalFocus, True, 10000) = 0 Then
+            tsLabel1.Text = "Export Completed. Please check log"
+        End If
 
     End Sub
 

@@ -12,8 +12,9 @@ Public Class FormsTests
         Return CType(Field(form, "StatusStrip1"), StatusStrip).Items("tsLabel1").Text
     End Function
 
+    'A folder whose name holds a space, which must reach exp within one argument.
     Private Shared Function NewFolder() As String
-        Dim folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Dim folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName() & " export")
         Directory.CreateDirectory(folder)
         Return folder
     End Function
@@ -55,6 +56,25 @@ Public Class FormsTests
         End Using
         Assert.Contains("Full export: no", File.ReadAllText(dump))
         Assert.Equal({dump}, Directory.GetFiles(folder))
+    End Sub
+
+    <Fact>
+    Public Sub ExportThatOutlivesTheWaitIsNotReportedCompleted()
+        Dim folder As String = NewFolder()
+        Dim slowExp As String = Path.Combine(folder, "exp")
+        File.WriteAllText(slowExp, "#!/bin/sh" & vbLf & "sleep 12" & vbLf)
+        Process.Start("chmod", "+x """ & slowExp & """").WaitForExit()
+        Dim oldPath As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", folder & ":" & oldPath)
+        Try
+            Using form As New Form1
+                form.Show()
+                Export(form, Path.Combine(folder, "slow.dmp"), "", False)
+                Assert.DoesNotContain("Export Completed", Status(form))
+            End Using
+        Finally
+            Environment.SetEnvironmentVariable("PATH", oldPath)
+        End Try
     End Sub
 
     <Fact>

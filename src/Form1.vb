@@ -29,7 +29,7 @@ Public Class Form1
     ''' </summary>
     Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         My.Settings.txtUserID = txtUserID.Text
-        My.Settings.txtPassword = txtPassword.Text
+        My.Settings.txtPassword = ProtectPassword(txtPassword.Text)
         My.Settings.txtSID = txtSID.Text
         My.Settings.txtFileSave = txtFileSave.Text
         My.Settings.txtLogFile = txtLogFile.Text
@@ -39,12 +39,29 @@ Public Class Form1
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         txtUserID.Text = My.Settings.txtUserID
-        txtPassword.Text = My.Settings.txtPassword
+        txtPassword.Text = UnprotectPassword(My.Settings.txtPassword)
         txtSID.Text = My.Settings.txtSID
         txtFileSave.Text = My.Settings.txtFileSave
         txtLogFile.Text = My.Settings.txtLogFile
         chkFullDMP.Checked = My.Settings.chkFullDMP
     End Sub
+
+    ' The password is kept in the user settings file encrypted for the current Windows user, as base 64.
+    Private Shared Function ProtectPassword(ByVal password As String) As String
+        Return Convert.ToBase64String(ProtectedData.Protect(Encoding.UTF8.GetBytes(password), Nothing, DataProtectionScope.CurrentUser))
+    End Function
+
+    ' A stored value that doesn't decrypt, such as the empty default or a password kept in plain text
+    ' by an earlier version, is shown as it is; it is encrypted when the form next closes.
+    Private Shared Function UnprotectPassword(ByVal stored As String) As String
+        Try
+            Return Encoding.UTF8.GetString(ProtectedData.Unprotect(Convert.FromBase64String(stored), Nothing, DataProtectionScope.CurrentUser))
+        Catch ex As FormatException
+            Return stored
+        Catch ex As CryptographicException
+            Return stored
+        End Try
+    End Function
 
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPassword.TextChanged
 
@@ -57,7 +74,7 @@ Public Class Form1
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         My.Settings.txtUserID = txtUserID.Text
-        My.Settings.txtPassword = txtPassword.Text
+        My.Settings.txtPassword = ProtectPassword(txtPassword.Text)
         My.Settings.txtSID = txtSID.Text
         My.Settings.txtFileSave = txtFileSave.Text
         My.Settings.txtLogFile = txtLogFile.Text

@@ -89,6 +89,8 @@ Public Class FormsTests
             CType(Field(first, "chkFullDMP"), CheckBox).Checked = True
             first.Close()
         End Using
+        Dim settings As Configuration.ApplicationSettingsBase = GetType(Form1).Assembly.GetType("WindowsApplication1.My.MySettings").GetProperty("Default").GetValue(Nothing)
+        Assert.DoesNotContain("secret", CStr(settings("txtPassword")))
         Using second As New Form1
             second.Show()
             Assert.Equal({"hr", "secret", "XE", "hr.dmp", "hr.log"}, {"txtUserID", "txtPassword", "txtSID", "txtFileSave", "txtLogFile"}.Select(Function(name) Field(second, name).Text))
